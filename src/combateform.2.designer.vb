@@ -1,0 +1,66 @@
+Partial Class combateform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Tiempomedico_btn As System.Windows.Forms.Button
+    Friend WithEvents tmrLookForPortChanges As System.Windows.Forms.Timer
+    Friend WithEvents rtbMonitor As System.Windows.Forms.RichTextBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents juez4a As System.Windows.Forms.PictureBox
+    Friend WithEvents juez3a As System.Windows.Forms.PictureBox
+    Friend WithEvents juez2a As System.Windows.Forms.PictureBox
+    Friend WithEvents juez1a As System.Windows.Forms.PictureBox
+    Friend WithEvents Tiempocombatetotal As System.Windows.Forms.Label
+    Friend WithEvents descansolabel As System.Windows.Forms.Label
+    Friend WithEvents Masrojo_btn As System.Windows.Forms.Button
+    Friend WithEvents Menosrojo_btn As System.Windows.Forms.Button
+    Friend WithEvents Menosazul_btn As System.Windows.Forms.Button
+    Friend WithEvents Masazul_btn As System.Windows.Forms.Button
+    Friend WithEvents Menosunafaltaazul_txt As System.Windows.Forms.Button
+    Friend WithEvents Masunafaltaazul_txt As System.Windows.Forms.Button
+    Friend WithEvents Menosunafaltarojo_txt As System.Windows.Forms.Button
+    Friend WithEvents Masunafaltarojo_txt As System.Windows.Forms.Button
+    Friend WithEvents Tiempocombate As System.Windows.Forms.Timer
+    Friend WithEvents Winazul_btn As System.Windows.Forms.Button
+    Friend WithEvents Winrojo_btn As System.Windows.Forms.Button
+    Friend WithEvents timedescanso As System.Windows.Forms.Timer
+    Friend WithEvents Round_lbl As System.Windows.Forms.Label
+    Friend WithEvents cascoazultimer As System.Windows.Forms.Timer
+    Friend WithEvents cascorojotimer As System.Windows.Forms.Timer
+    Friend WithEvents petoazultimer As System.Windows.Forms.Timer
+    Friend WithEvents petorojotimer As System.Windows.Forms.Timer
+    Friend WithEvents juez1r As System.Windows.Forms.PictureBox
+    Friend WithEvents juez3r As System.Windows.Forms.PictureBox
+    Friend WithEvents juez2r As System.Windows.Forms.PictureBox
+    Friend WithEvents juez4r As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tiempoespera_btn As System.Windows.Forms.Button
+    Friend WithEvents Iniciar_btn As System.Windows.Forms.Button
+    Friend WithEvents Faltasrojo As System.Windows.Forms.Label
+    Friend WithEvents Kiongoazul As System.Windows.Forms.PictureBox
+    Friend WithEvents Kiongorojo As System.Windows.Forms.PictureBox
+    Friend WithEvents rojowinstimer As System.Windows.Forms.Timer
+    Friend WithEvents azulwinstimer As System.Windows.Forms.Timer
+    Friend WithEvents Puntoazulefecto As System.Windows.Forms.Timer
+    Friend WithEvents Puntorojoefecto As System.Windows.Forms.Timer
+    Friend WithEvents Tiempomedico As System.Windows.Forms.Timer
+    Friend WithEvents Tiempoespera As System.Windows.Forms.Timer
+    Friend WithEvents Faltasazul As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents COMBATE_txt As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Juezcentral_txt As System.Windows.Forms.ComboBox
+    Friend WithEvents Crono_txt As System.Windows.Forms.ComboBox
+    Friend WithEvents Juez4_txt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Juez3_txt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Juez2_txt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Juez1_txt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+
+End Class
