@@ -149,6 +149,8 @@ Partial Public Class combateform
     Public Minutoscombate As Integer
 
     Public Roundolocal As Integer
+    Public contadordescanso As Integer 'segundos de descanso contados
+    Public Segundothiempo As Integer 'segundos del round en curso
     Public Contadorcascoazul As Integer
 
     ''' <summary>

@@ -1240,7 +1240,7 @@ Public Class menuform
         ' after every change so that the settings are always preserved. Just the
         ' open port on startup option must be saved here.
         If MyPortSettingsDialog.cmbPort.SelectedIndex > -1 Then
-           
+            SaveSetting(ComPorts.RegistryApp, ComPorts.RegistrySection, "OpenComPortOnStartup", CStr(MyPortSettingsDialog.chkOpenComPortOnStartup.Checked))
         End If
     End Sub
 
@@ -1419,6 +1419,7 @@ Private Sub UpdateStatusLabel(ByVal status As String)
         ' Initialize display elements to empty.
         InitializeDisplayElements()
         ' Set the initial port parameters. SetInitialPortParameters checks for presence of a port.
+        savedOpenPortOnStartup = CBool(GetSetting(ComPorts.RegistryApp, ComPorts.RegistrySection, "OpenComPortOnStartup", "False"))
         SetInitialPortParameters()
 
         ' Open the port automatically if the "Open Port On Startup" option is chosen.
