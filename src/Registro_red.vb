@@ -11,7 +11,7 @@ Public Class Registro_red
     Dim Fecha_hoy As String
     Dim Hora_hoy As String
     Function Ganarojored()
-        Dim cn1 As New MySqlConnection("data source='192.168.1.100';user id='appuser'; password='YOUR_PASSWORD'; database='solrafen'")
+        Dim cn1 As New MySqlConnection("data source='" & ipservidor & "';user id='" & userservidor & "'; password='" & passwordservidor & "'; database='solrafen'")
         ' Stores the current scores, sets gana to 'Rojo' and estado to 'Terminado', which ends the
         ' bout.
         Dim QUERY = "update combate set azul = @azul, rojo = @rojo, comentario = 'Gana rojo' , gana ='Rojo' , estado = 'Terminado' where codigo = @codigo "
@@ -31,7 +31,7 @@ Public Class Registro_red
     End Function
 
     Function Ganaazulred()
-        Dim cn1 As New MySqlConnection("data source='192.168.1.100';user id='appuser'; password='YOUR_PASSWORD'; database='solrafen'")
+        Dim cn1 As New MySqlConnection("data source='" & ipservidor & "';user id='" & userservidor & "'; password='" & passwordservidor & "'; database='solrafen'")
         Dim QUERY = "update combate set azul = @azul, rojo = @rojo, comentario = 'Gana azul' , gana ='Azul' , estado = 'Terminado' where codigo = @codigo "
         Dim da As New MySqlDataAdapter(QUERY, cn1)
         da.SelectCommand.Parameters.AddWithValue("@azul", combateform.Azulpunto_lbl.Text)
@@ -43,7 +43,7 @@ Public Class Registro_red
     End Function
 
     Function finround()
-        Dim cn1 As New MySqlConnection("data source='192.168.1.100';user id='appuser'; password='YOUR_PASSWORD'; database='solrafen'")
+        Dim cn1 As New MySqlConnection("data source='" & ipservidor & "';user id='" & userservidor & "'; password='" & passwordservidor & "'; database='solrafen'")
         ' Only the scores and comment change; estado keeps its earlier value, so the bout stays
         ' running.
         Dim QUERY = "update combate set azul = @azul, rojo = @rojo, comentario = 'termino de roun' where codigo = @codigo "
@@ -55,7 +55,7 @@ Public Class Registro_red
         da.Fill(dt)
     End Function
     Function actualizaround()
-        Dim cn As New MySqlConnection("data source='192.168.1.100';user id='appuser'; password='YOUR_PASSWORD'; database='solrafen'")
+        Dim cn As New MySqlConnection("data source='" & ipservidor & "';user id='" & userservidor & "'; password='" & passwordservidor & "'; database='solrafen'")
         Dim QUERY = "update combate set azul = @azul, rojo = @rojo, comentario = 'termino de roun' where codigo = @codigo "
         Dim da As New MySqlDataAdapter(QUERY, cn)
         da.SelectCommand.Parameters.AddWithValue("@azul", combateform.Azulpunto_lbl.Text)
@@ -66,7 +66,7 @@ Public Class Registro_red
     End Function
 
     Function iniciacombate()
-        Dim cn As New MySqlConnection("data source='192.168.1.100';user id='appuser'; password='YOUR_PASSWORD'; database='solrafen'")
+        Dim cn As New MySqlConnection("data source='" & ipservidor & "';user id='" & userservidor & "'; password='" & passwordservidor & "'; database='solrafen'")
         Fecha_hoy = Format(Now.Date, "yyyy-MM-dd")
         Hora_hoy = (Now.Hour & ":" & Now.Minute)
         ' Hour and minute are not zero-padded, so at 9:05 with bout 12 the code ends in "-9:5-12".
@@ -86,7 +86,7 @@ Public Class Registro_red
     End Function
 
     Function testconexion()
-        Dim cn As New MySqlConnection("data source='192.168.1.100';user id='appuser'; password='YOUR_PASSWORD'; database='solrafen'")
+        Dim cn As New MySqlConnection("data source='" & ipservidor & "';user id='" & userservidor & "'; password='" & passwordservidor & "'; database='solrafen'")
         Dim QUERY = "SELECT * FROM test  "
         Dim da As New MySqlDataAdapter(QUERY, cn)
         Dim dt As New DataTable()
