@@ -12,4 +12,4 @@ if [ -n "$missing" ]; then
 fi
 mkdir -p "$top/build"
 gcc -shared -fPIC -o "$top/build/modemlines.so" "$top/stubs/scoringbox/modemlines.c" -ldl
-dotnet build "$top/tests/ObleRa.Tests.vbproj" -nologo -v q
+dotnet build "$top/tests/ObleRa.Tests.vbproj" -nologo -v q -clp:ErrorsOnly

@@ -592,7 +592,7 @@ Public Class menuform
                     comm = AdaptadorEjercicioArbitros(conn, combateform.Juez1var_combate, "Pulso peto rojo")
                     ds = New DataSet
                     comm.Fill(ds)
-                ElseIf InStr(rtbMonitor.Text, "A,10") <> 0 And Estadocombate = "iniciado" Then
+                ElseIf InStr(rtbMonitor.Text, "A,10") <> 0 And InStr(rtbMonitor.Text, "A,100") = 0 And Estadocombate = "iniciado" Then
                     rtbMonitor.Text = ""
                     ' The "A," codes light a cumulative bar: "A,10" shows Disazul1, "A,50" shows
                     ' Disazul1 to Disazul5, and "A,100" shows all ten. Lights are only switched on
@@ -604,8 +604,8 @@ Public Class menuform
                     ' non-numeric value throws InvalidCastException and a negative one throws
                     ' OverflowException. That happens after the monitor is cleared and the lights
                     ' are shown, but before the point and the log entry. Maspuntoazul runs only
-                    ' when Minpetos is at least this branch's number, here 10.
-                    If CUInt(Minpetos) >= 10 Then
+                    ' when this branch's power, here 10, reaches Minpetos.
+                    If 10 >= CUInt(Minpetos) Then
                         combateform.Maspuntoazul()
                     End If
                     combateform.Timer1.Enabled = True
@@ -625,7 +625,7 @@ Public Class menuform
                     Diagnostico.Timer1.Enabled = True
                     combateform.Disazul1.Visible = True
                     combateform.Disazul2.Visible = True
-                    If CUInt(Minpetos) >= 20 Then
+                    If 20 >= CUInt(Minpetos) Then
                         combateform.Maspuntoazul()
                     End If
                     combateform.Timer1.Enabled = True
@@ -646,7 +646,7 @@ Public Class menuform
                     combateform.Disazul1.Visible = True
                     combateform.Disazul2.Visible = True
                     combateform.Disazul3.Visible = True
-                    If CUInt(Minpetos) >= 30 Then
+                    If 30 >= CUInt(Minpetos) Then
                         combateform.Maspuntoazul()
                     End If
                     combateform.Timer1.Enabled = True
@@ -670,7 +670,7 @@ Public Class menuform
                     combateform.Disazul2.Visible = True
                     combateform.Disazul3.Visible = True
                     combateform.Disazul4.Visible = True
-                    If CUInt(Minpetos) >= 40 Then
+                    If 40 >= CUInt(Minpetos) Then
                         combateform.Maspuntoazul()
                     End If
                     combateform.Timer1.Enabled = True
@@ -696,7 +696,7 @@ Public Class menuform
                     combateform.Disazul3.Visible = True
                     combateform.Disazul4.Visible = True
                     combateform.Disazul5.Visible = True
-                    If CUInt(Minpetos) >= 50 Then
+                    If 50 >= CUInt(Minpetos) Then
                         combateform.Maspuntoazul()
                     End If
                     combateform.Timer1.Enabled = True
@@ -723,7 +723,7 @@ Public Class menuform
                     combateform.Disazul4.Visible = True
                     combateform.Disazul5.Visible = True
                     combateform.Disazul6.Visible = True
-                    If CUInt(Minpetos) >= 60 Then
+                    If 60 >= CUInt(Minpetos) Then
                         combateform.Maspuntoazul()
                     End If
                     combateform.Timer1.Enabled = True
@@ -752,7 +752,7 @@ Public Class menuform
                     combateform.Disazul5.Visible = True
                     combateform.Disazul6.Visible = True
                     combateform.Disazul7.Visible = True
-                    If CUInt(Minpetos) >= 70 Then
+                    If 70 >= CUInt(Minpetos) Then
                         combateform.Maspuntoazul()
                     End If
                     combateform.Timer1.Enabled = True
@@ -782,7 +782,7 @@ Public Class menuform
                     combateform.Disazul6.Visible = True
                     combateform.Disazul7.Visible = True
                     combateform.Disazul8.Visible = True
-                    If CUInt(Minpetos) >= 80 Then
+                    If 80 >= CUInt(Minpetos) Then
                         combateform.Maspuntoazul()
                     End If
                     combateform.Timer1.Enabled = True
@@ -815,7 +815,7 @@ Public Class menuform
                     combateform.Disazul7.Visible = True
                     combateform.Disazul8.Visible = True
                     combateform.Disazul9.Visible = True
-                    If CUInt(Minpetos) >= 90 Then
+                    If 90 >= CUInt(Minpetos) Then
                         combateform.Maspuntoazul()
                     End If
                     combateform.Timer1.Enabled = True
@@ -849,7 +849,7 @@ Public Class menuform
                     combateform.Disazul8.Visible = True
                     combateform.Disazul9.Visible = True
                     combateform.Disazul10.Visible = True
-                    If CUInt(Minpetos) >= 100 Then
+                    If 100 >= CUInt(Minpetos) Then
                         combateform.Maspuntoazul()
                     End If
                     combateform.Timer1.Enabled = True
@@ -860,12 +860,12 @@ Public Class menuform
                     comm = AdaptadorEjercicioArbitros(conn, "Peto electronico", "Pulso peto azul")
                     ds = New DataSet
                     comm.Fill(ds)
-                ElseIf InStr(rtbMonitor.Text, "R,10") <> 0 And Estadocombate = "iniciado" Then
+                ElseIf InStr(rtbMonitor.Text, "R,10") <> 0 And InStr(rtbMonitor.Text, "R,100") = 0 And Estadocombate = "iniciado" Then
                     rtbMonitor.Text = ""
                     Diagnostico.Disred1.Visible = True
                     Diagnostico.Timer1.Enabled = True
                     combateform.Disred1.Visible = True
-                    If CUInt(Minpetos) >= 10 Then
+                    If 10 >= CUInt(Minpetos) Then
                         combateform.Maspuntorojo()
                     End If
                     combateform.Timer1.Enabled = True
@@ -883,7 +883,7 @@ Public Class menuform
                     Diagnostico.Timer1.Enabled = True
                     combateform.Disred1.Visible = True
                     combateform.Disred2.Visible = True
-                    If CUInt(Minpetos) >= 20 Then
+                    If 20 >= CUInt(Minpetos) Then
                         combateform.Maspuntorojo()
                     End If
                     combateform.Timer1.Enabled = True
@@ -903,7 +903,7 @@ Public Class menuform
                     combateform.Disred1.Visible = True
                     combateform.Disred2.Visible = True
                     combateform.Disred3.Visible = True
-                    If CUInt(Minpetos) >= 30 Then
+                    If 30 >= CUInt(Minpetos) Then
                         combateform.Maspuntorojo()
                     End If
                     combateform.Timer1.Enabled = True
@@ -925,7 +925,7 @@ Public Class menuform
                     combateform.Disred2.Visible = True
                     combateform.Disred3.Visible = True
                     combateform.Disred4.Visible = True
-                    If CUInt(Minpetos) >= 40 Then
+                    If 40 >= CUInt(Minpetos) Then
                         combateform.Maspuntorojo()
                     End If
                     combateform.Timer1.Enabled = True
@@ -949,7 +949,7 @@ Public Class menuform
                     combateform.Disred3.Visible = True
                     combateform.Disred4.Visible = True
                     combateform.Disred5.Visible = True
-                    If CUInt(Minpetos) >= 50 Then
+                    If 50 >= CUInt(Minpetos) Then
                         combateform.Maspuntorojo()
                     End If
                     combateform.Timer1.Enabled = True
@@ -975,7 +975,7 @@ Public Class menuform
                     combateform.Disred4.Visible = True
                     combateform.Disred5.Visible = True
                     combateform.Disred6.Visible = True
-                    If CUInt(Minpetos) >= 60 Then
+                    If 60 >= CUInt(Minpetos) Then
                         combateform.Maspuntorojo()
                     End If
                     combateform.Timer1.Enabled = True
@@ -1003,7 +1003,7 @@ Public Class menuform
                     combateform.Disred5.Visible = True
                     combateform.Disred6.Visible = True
                     combateform.Disred7.Visible = True
-                    If CUInt(Minpetos) >= 70 Then
+                    If 70 >= CUInt(Minpetos) Then
                         combateform.Maspuntorojo()
                     End If
                     combateform.Timer1.Enabled = True
@@ -1033,7 +1033,7 @@ Public Class menuform
                     combateform.Disred6.Visible = True
                     combateform.Disred7.Visible = True
                     combateform.Disred8.Visible = True
-                    If CUInt(Minpetos) >= 80 Then
+                    If 80 >= CUInt(Minpetos) Then
                         combateform.Maspuntorojo()
                     End If
                     combateform.Timer1.Enabled = True
@@ -1065,7 +1065,7 @@ Public Class menuform
                     combateform.Disred7.Visible = True
                     combateform.Disred8.Visible = True
                     combateform.Disred9.Visible = True
-                    If CUInt(Minpetos) >= 90 Then
+                    If 90 >= CUInt(Minpetos) Then
                         combateform.Maspuntorojo()
                     End If
                     combateform.Timer1.Enabled = True
@@ -1099,7 +1099,7 @@ Public Class menuform
                     combateform.Disred8.Visible = True
                     combateform.Disred9.Visible = True
                     combateform.Disred10.Visible = True
-                    If CUInt(Minpetos) >= 100 Then
+                    If 100 >= CUInt(Minpetos) Then
                         combateform.Maspuntorojo()
                     End If
 

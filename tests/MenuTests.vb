@@ -13,4 +13,33 @@ Public Class MenuTests
                       Assert.True(MyProject.Forms.menuform.Visible)
                   End Sub)
     End Sub
+
+    <Fact>
+    Public Sub EachMenuButtonOpensItsWindowAndClosingItBringsTheMenuBack()
+        Court.Run(Sub()
+                      Dim menu = MyProject.Forms.menuform
+                      Dim windows = New Dictionary(Of Button, Func(Of Form)) From {
+                          {menu.Combate_btn, Function() MyProject.Forms.combateform},
+                          {menu.Resultados_btn, Function() MyProject.Forms.verresultados},
+                          {menu.Configurarjueces_btn, Function() MyProject.Forms.cargarjueces},
+                          {menu.Parametros_btn, Function() MyProject.Forms.parametrosform},
+                          {menu.Diagnosticos_btn, Function() MyProject.Forms.Diagnostico}}
+                      For Each pair In windows
+                          pair.Key.PerformClick()
+                          Court.Pump(Function() False, 100)
+                          Dim window = pair.Value.Invoke()
+                          Assert.True(window.Visible, window.Name)
+                          window.Close()
+                          Assert.True(menu.Visible, window.Name)
+                      Next
+                      Dim dialogShown As Boolean
+                      AddHandler menu.MyPortSettingsDialog.Shown, Sub()
+                                                                       dialogShown = True
+                                                                       menu.MyPortSettingsDialog.btnCancel.PerformClick()
+                                                                   End Sub
+                      menu.btnPort.PerformClick()
+                      Assert.True(dialogShown)
+                      Assert.Empty(Court.Messages)
+                  End Sub)
+    End Sub
 End Class
