@@ -14,6 +14,7 @@ Public Module Court
     Private menuShown As Boolean
     Private ReadOnly answers As New Queue(Of DialogResult)
     Private watcher As System.Windows.Forms.Timer
+    Private shownFailure As ExceptionDispatchInfo
 
     ' The globals as menuform's Load left them, before any test changed them.
     Public LoadedNrounds, LoadedCoincidencia, LoadedMinpetos, LoadedPuerto As String
@@ -45,9 +46,11 @@ Public Module Court
                          Try
                              Fresh()
                              body()
+                             If shownFailure IsNot Nothing Then shownFailure.Throw()
                          Catch ex As Exception
                              failure = ExceptionDispatchInfo.Capture(ex)
                          Finally
+                             shownFailure = Nothing
                              CloseAllButMenu()
                          End Try
                          done.Set()
@@ -88,7 +91,9 @@ Public Module Court
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If f IsNot menu AndAlso Not f.IsDisposed Then f.Close()
         Next
-        ' Forms only hidden (Registro_red) stay open; the port is closed at the end of each test.
+        ' AccessForm also lights the hidden default instances; the next test starts with new ones.
+        MyProject.Forms.combateform = Nothing
+        MyProject.Forms.Diagnostico = Nothing
         menu.Desconectar()
         menu.Show()
     End Sub
@@ -108,6 +113,22 @@ Public Module Court
                 f.DialogResult = If(answers.Count > 0, answers.Dequeue(), DialogResult.No)
             End If
         Next
+    End Sub
+
+    ''' <summary>Runs action once from the message loop, so inside the modal dialog opened next.</summary>
+    Public Sub WhileModal(ByVal dialog As Form, ByVal action As Action)
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   timer.Dispose()
+                                   Try
+                                       action()
+                                   Catch ex As Exception
+                                       ' Seen by Run once the dialog has closed.
+                                       shownFailure = ExceptionDispatchInfo.Capture(ex)
+                                       dialog.Close()
+                                   End Try
+                               End Sub
+        timer.Start()
     End Sub
 
     ''' <summary>Lets the forms run until done() holds or the time runs out.</summary>
@@ -175,5 +196,33 @@ Public Module Court
 
     Public Function Column(ByVal sql As String, ByVal ParamArray values() As Object) As String()
         Return Rows(sql, values).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray()
+    End Function
+End Module
+
+' The bout setup as the operator does it: Combate from the menu, CARGAR, the bout number and the
+' officials picked from the judges list, PREPARAR, INICIAR.
+Public Module Bout
+    Public ReadOnly Officials() As String = {"Cronos", "Ana", "Beto", "Carla", "Dario", "Elena"}
+
+    Public Function Open() As ObleRa.combateform
+        For i = 0 To Officials.Length - 1
+            Court.Exec("insert into jueces (Rut, Nombre, Visible) values (?, ?, 'si')", CStr(i + 1), Officials(i))
+        Next
+        MyProject.Forms.menuform.Combate_btn.PerformClick()
+        Return MyProject.Forms.combateform
+    End Function
+
+    Public Function Start(ByVal numero As String) As ObleRa.combateform
+        Dim combate = Open()
+        combate.Iniciar_btn.PerformClick()
+        combate.COMBATE_txt.Text = numero
+        Dim combos = {combate.Crono_txt, combate.Juez1_txt, combate.Juez2_txt, combate.Juez3_txt, combate.Juez4_txt, combate.Juezcentral_txt}
+        For i = 0 To combos.Length - 1
+            combos(i).SelectedIndex = i
+        Next
+        combate.Iniciar_btn.PerformClick()
+        Assert.Equal("INICIAR", combate.Iniciar_btn.Text)
+        combate.Iniciar_btn.PerformClick()
+        Return combate
     End Function
 End Module

@@ -33,10 +33,10 @@ Public Class MenuTests
                           Assert.True(menu.Visible, window.Name)
                       Next
                       Dim dialogShown As Boolean
-                      AddHandler menu.MyPortSettingsDialog.Shown, Sub()
-                                                                       dialogShown = True
-                                                                       menu.MyPortSettingsDialog.btnCancel.PerformClick()
-                                                                   End Sub
+                      Court.WhileModal(menu.MyPortSettingsDialog, Sub()
+                                                                   dialogShown = True
+                                                                   menu.MyPortSettingsDialog.btnCancel.PerformClick()
+                                                               End Sub)
                       menu.btnPort.PerformClick()
                       Assert.True(dialogShown)
                       Assert.Empty(Court.Messages)
