@@ -58,7 +58,7 @@ Public Class cargarjueces
         End If
     End Sub
 
-    Private Sub Agregar_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Agregar_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Agregar_btn.Click
 
         If Agregar_btn.Text = "Agregar" Then
             Me.Height = 531
@@ -94,7 +94,7 @@ Public Class cargarjueces
 
     End Sub
 
-    Private Sub Editar_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Editar_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Editar_btn.Click
         ' An empty code means no row is selected, since every save clears the fields.
         If Rut_txt.Text = "" Then
             MsgBox("Debe seleccionar un juez de la lista para modificar", MsgBoxStyle.Critical, "Modificar")
@@ -117,7 +117,7 @@ Public Class cargarjueces
         End If
     End Sub
 
-    Private Sub Eliminar_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Eliminar_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Eliminar_btn.Click
         If Rut_txt.Text = "" Then
             MsgBox("Debe seleccionar un juez de la lista para eliminar", MsgBoxStyle.Critical, "Eliminar")
         Else
@@ -197,7 +197,7 @@ Public Class cargarjueces
         Rut_txt.Text = ""
     End Function
 
-    Private Sub DataGridView1_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DataGridView1_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView1.Click
         ' An empty id cell clears the fields and leaves only adding possible.
         If DataGridView1.SelectedRows(0).Cells(0).Value.ToString() = "" Then
             Rut_txt.Text = ""

@@ -118,7 +118,7 @@ Partial Public Class combateform
             definicionform.Visible = False
         End If
     End Sub
-    Private Sub Empate_btn_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Empate_btn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Empate_btn.Click
         If Estado = "Iniciado" And MsgBox("¿Esta seguro que desea declarar este combate como empatado?", vbYesNo, "Empate") = MsgBoxResult.Yes Then
             Ganarojo()
             Ganaazul()

@@ -157,6 +157,11 @@ Public Module Court
         Assert.True(arrived, "the program did not read " & code)
     End Sub
 
+    ''' <summary>A click on a control that is not a button (a grid, say).</summary>
+    Public Sub Click(ByVal control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, New Object() {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Raises a timer's Tick as its own interval would.</summary>
     Public Sub Tick(ByVal timer As System.Windows.Forms.Timer)
         GetType(System.Windows.Forms.Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, New Object() {EventArgs.Empty})
@@ -214,15 +219,21 @@ Public Module Bout
 
     Public Function Start(ByVal numero As String) As ObleRa.combateform
         Dim combate = Open()
+        Prepare(combate, numero)
+        combate.Iniciar_btn.PerformClick()
+        Return combate
+    End Function
+
+    ' CARGAR, the bout number and officials, PREPARAR: INICIAR comes next.
+    Public Sub Prepare(ByVal combate As ObleRa.combateform, ByVal numero As String)
         combate.Iniciar_btn.PerformClick()
         combate.COMBATE_txt.Text = numero
         Dim combos = {combate.Crono_txt, combate.Juez1_txt, combate.Juez2_txt, combate.Juez3_txt, combate.Juez4_txt, combate.Juezcentral_txt}
         For i = 0 To combos.Length - 1
+            combos(i).SelectedIndex = -1
             combos(i).SelectedIndex = i
         Next
         combate.Iniciar_btn.PerformClick()
         Assert.Equal("INICIAR", combate.Iniciar_btn.Text)
-        combate.Iniciar_btn.PerformClick()
-        Return combate
-    End Function
+    End Sub
 End Module
