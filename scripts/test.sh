@@ -4,7 +4,7 @@ set -e
 top=$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)
 bash "$top/scripts/setup.sh"
 source "$top/scripts/services.sh"
-runner=$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
+runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 home=$(mktemp -d)   # the tests' own registry (saved port settings) under Mono
 set +e
 HOME=$home LD_PRELOAD="$top/build/modemlines.so" xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" \

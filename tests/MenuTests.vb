@@ -42,4 +42,24 @@ Public Class MenuTests
                       Assert.Empty(Court.Messages)
                   End Sub)
     End Sub
+
+    <Fact>
+    Public Sub CombateAndDiagnosticoOpenWithNoScoringBox()
+        Court.Run(Sub()
+                      Dim menu = MyProject.Forms.menuform
+                      menu.UserPort1.SelectedPort.PortName = "/dev/ttyUSB9"
+                      Try
+                          menu.Combate_btn.PerformClick()
+                          Assert.True(MyProject.Forms.combateform.Visible)
+                          MyProject.Forms.combateform.Close()
+                          menu.Diagnosticos_btn.PerformClick()
+                          Assert.True(MyProject.Forms.Diagnostico.Visible)
+                          Assert.False(menu.UserPort1.SelectedPort.IsOpen)
+                          MyProject.Forms.Diagnostico.Close()
+                          Assert.True(menu.Visible)
+                      Finally
+                          menu.UserPort1.SelectedPort.PortName = "/dev/ttyUSB0"
+                      End Try
+                  End Sub)
+    End Sub
 End Class
