@@ -19,7 +19,7 @@ Public Module Court
     ' The globals as menuform's Load left them, before any test changed them.
     Public LoadedNrounds, LoadedCoincidencia, LoadedMinpetos, LoadedPuerto As String
 
-    ' Message boxes seen since Answer was last called: caption, then text.
+    ' Message boxes seen in this test: caption, then text.
     Public ReadOnly Messages As New List(Of String)
 
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "obleRa-tests")
@@ -51,9 +51,13 @@ Public Module Court
                              failure = ExceptionDispatchInfo.Capture(ex)
                          Finally
                              shownFailure = Nothing
-                             CloseAllButMenu()
+                             Try
+                                 CloseAllButMenu()
+                             Catch ex As Exception
+                                 If failure Is Nothing Then failure = ExceptionDispatchInfo.Capture(ex)
+                             End Try
+                             done.Set()
                          End Try
-                         done.Set()
                      End Sub)
             done.Wait()
         End Using
@@ -74,6 +78,8 @@ Public Module Court
             watcher.Start()
         End If
         If Not menuShown Then
+            ' Without the stand-in the menu would fall back to the machine's own first port.
+            If Not File.Exists(BoxEnd) Then Throw New InvalidOperationException("The scoring-box stand-in is not running; scripts/test.sh starts it.")
             ' As My.Application does: the default instance of menuform, shown.
             MyProject.Forms.menuform.Show()
             menuShown = True
@@ -165,11 +171,6 @@ Public Module Court
     ''' <summary>Raises a timer's Tick as its own interval would.</summary>
     Public Sub Tick(ByVal timer As System.Windows.Forms.Timer)
         GetType(System.Windows.Forms.Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, New Object() {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Calls a form's handler that no control of the form can reach from a test.</summary>
-    Public Sub Handler(ByVal target As Object, ByVal name As String)
-        target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {target, EventArgs.Empty})
     End Sub
 
     Public Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
