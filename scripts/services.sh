@@ -17,3 +17,5 @@ bash "$top/stubs/scoringbox/box.sh" /dev/ttyUSB0 "$BOX" &
 box_pid=$!
 trap 'kill $box_pid 2>/dev/null' EXIT
 for _ in $(seq 50); do [ -e /dev/ttyUSB0 ] && [ -e "$BOX" ] && break; sleep 0.1; done
+# Without the cable the program would fall back to the machine's own first port.
+[ -e /dev/ttyUSB0 ] && [ -e "$BOX" ] || { echo "the scoring-box stand-in did not start" >&2; exit 1; }
