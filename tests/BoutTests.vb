@@ -17,11 +17,7 @@ Public Class BoutTests
                       Assert.Equal("PREPARAR", combate.Iniciar_btn.Text)
 
                       combate.COMBATE_txt.Text = "12"
-                      Dim combos = {combate.Crono_txt, combate.Juez1_txt, combate.Juez2_txt, combate.Juez3_txt, combate.Juez4_txt, combate.Juezcentral_txt}
-                      For i = 0 To combos.Length - 1
-                          combos(i).SelectedIndex = -1
-                          combos(i).SelectedIndex = i
-                      Next
+                      Bout.PickOfficials(combate)
                       ' Enter in the number field prepares the bout like PREPARAR.
                       GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(combate.COMBATE_txt, {New KeyPressEventArgs(ChrW(13))})
                       Assert.Equal({"INICIAR", "COMBATE N° 12"}, {combate.Iniciar_btn.Text, combate.Numcom_lbl.Text})

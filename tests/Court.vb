@@ -174,15 +174,7 @@ Public Module Court
     End Sub
 
     Public Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
-        Using c As New SqliteConnection("Data Source=" & DatabaseFile)
-            c.Open()
-            Using cmd As New SqliteCommand(sql, c)
-                For Each v In values
-                    cmd.Parameters.Add(New SqliteParameter With {.Value = v})
-                Next
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        Rows(sql, values)
     End Sub
 
     Public Function Rows(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
@@ -225,15 +217,20 @@ Public Module Bout
         Return combate
     End Function
 
-    ' CARGAR, the bout number and officials, PREPARAR: INICIAR comes next.
-    Public Sub Prepare(ByVal combate As ObleRa.combateform, ByVal numero As String)
-        combate.Iniciar_btn.PerformClick()
-        combate.COMBATE_txt.Text = numero
+    ' The timekeeper, the four judges and the central judge, in that order from the judges list.
+    Public Sub PickOfficials(ByVal combate As ObleRa.combateform)
         Dim combos = {combate.Crono_txt, combate.Juez1_txt, combate.Juez2_txt, combate.Juez3_txt, combate.Juez4_txt, combate.Juezcentral_txt}
         For i = 0 To combos.Length - 1
             combos(i).SelectedIndex = -1
             combos(i).SelectedIndex = i
         Next
+    End Sub
+
+    ' CARGAR, the bout number and officials, PREPARAR: INICIAR comes next.
+    Public Sub Prepare(ByVal combate As ObleRa.combateform, ByVal numero As String)
+        combate.Iniciar_btn.PerformClick()
+        combate.COMBATE_txt.Text = numero
+        PickOfficials(combate)
         combate.Iniciar_btn.PerformClick()
         Assert.Equal("INICIAR", combate.Iniciar_btn.Text)
     End Sub
