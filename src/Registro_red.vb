@@ -93,12 +93,12 @@ Public Class Registro_red
         da.Fill(dt)
         DataGridView1.DataSource = dt
         Dim FilaActual As DataGridViewRow = DataGridView1.CurrentRow
-        ' Only this exact first-cell value counts as success; any other value is shown as the
-        ' error text.
-        If CStr(FilaActual.Cells(0).Value) = "asinoma" Then
+        ' Only this exact first-cell value counts as success; any other value, or none when no
+        ' row came back, is shown as the error text.
+        If CStr(FilaActual?.Cells(0).Value) = "asinoma" Then
             MsgBox("Conexión ok", MsgBoxStyle.Information, "Conexion OK")
         Else
-            MsgBox(CStr(FilaActual.Cells(0).Value), MsgBoxStyle.Information, "Error de conexion")
+            MsgBox(CStr(FilaActual?.Cells(0).Value), MsgBoxStyle.Information, "Error de conexion")
         End If
     End Function
 

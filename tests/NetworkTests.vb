@@ -4,15 +4,20 @@ Imports ObleRa.My
 ' Network mode against the MariaDB that the test command starts on 127.0.0.1 (src/solrafen.sql).
 Public Class NetworkTests
 
-    Private Shared Function ServerRow(ByVal numero As String) As String()
+    Private Shared Function Server(ByVal sql As String, Optional ByVal numero As String = "") As DataTable
         Using cn As New MySqlConnection("server=" & ipservidor & ";user id=" & userservidor & ";password=" & passwordservidor & ";database=solrafen")
             Dim table As New DataTable
-            Using da As New MySqlDataAdapter("select estado, cancha, azul, rojo, gana, comentario from combate where num_combate = @n", cn)
+            Using da As New MySqlDataAdapter(sql, cn)
                 da.SelectCommand.Parameters.AddWithValue("@n", numero)
                 da.Fill(table)
             End Using
-            Return table.Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(v) If(IsDBNull(v), "", CStr(v))).ToArray()
+            Return table
         End Using
+    End Function
+
+    Private Shared Function ServerRow(ByVal numero As String) As String()
+        Dim table = Server("select estado, cancha, azul, rojo, gana, comentario from combate where num_combate = @n", numero)
+        Return table.Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(v) If(IsDBNull(v), "", CStr(v))).ToArray()
     End Function
 
     <Fact>
@@ -28,6 +33,15 @@ Public Class NetworkTests
                       Assert.Equal({"Conexion OK: Conexión ok", "Conexion OK: Conexión ok", "Parametros: Cambios aplicados"}, Court.Messages)
                       Assert.Equal("si", Coneccionvar)
                       Assert.Equal({"si"}, Court.Column("select coneccion from configuracion"))
+
+                      ' With no row to read, the test reports an error instead of failing.
+                      Server("delete from test")
+                      Try
+                          p.Test_btn.PerformClick()
+                          Assert.Equal("Error de conexion: ", Court.Messages.Last())
+                      Finally
+                          Server("insert into test (valor) values ('asinoma')")
+                      End Try
                   End Sub)
     End Sub
 
