@@ -199,7 +199,7 @@ Public Class cargarjueces
 
     Private Sub DataGridView1_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView1.Click
         ' An empty id cell clears the fields and leaves only adding possible.
-        If DataGridView1.SelectedRows(0).Cells(0).Value.ToString() = "" Then
+        If "" & DataGridView1.SelectedRows(0).Cells(0).Value = "" Then
             Rut_txt.Text = ""
             Nombre_txt.Text = ""
             Editar_btn.Enabled = False

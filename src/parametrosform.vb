@@ -223,7 +223,9 @@ Public Class parametrosform
             End If
             Variables_publicas.Coneccionvar = Tipoconeccionvar
             Variables_publicas.ncanchas_var = Numcanchas_txt.Text
-            If Arbitros.Text < Coincidencia_txt.Text Then
+            Variables_publicas.Tiempocoincidencia = coincidencias_txt.Text
+            Variables_publicas.Minpetos = Potminpetos_txt.Text
+            If Val(Arbitros.Text) < Val(Coincidencia_txt.Text) Then
                 MsgBox("Las coincidencias deben ser igual o menores a la cantidad de arbitros del combate", MsgBoxStyle.Critical, "Error")
                 Coincidencia_txt.Text = Val(Arbitros.Text - 1)
             Else
@@ -233,7 +235,7 @@ Public Class parametrosform
                 ' Jet OLE DB ignores parameter names and binds by position, so the AddWithValue
                 ' calls below must stay in the same order as the ? marks, with id_configuracion
                 ' last for the WHERE clause.
-                Dim myselectcommand1 = New OleDbDataAdapter("UPDATE configuracion set  hacersonidoiniciar=?,sonidoiniciar=?,Hacersonidopunto=?,sonidopunto=?,nround=?,segundosround=?,Segundosdescanso=?,narbitro=?,Coincidencia=?,Puntooro= ?,preinfantiles = ?, coneccion= ?,ncanchas=?,tiempocoincidencia=?,puertocom = ?,cuentaregresiva = ?  where id_configuracion = ? ", oleDbConec)
+                Dim myselectcommand1 = New OleDbDataAdapter("UPDATE configuracion set  hacersonidoiniciar=?,sonidoiniciar=?,Hacersonidopunto=?,sonidopunto=?,nround=?,segundosround=?,Segundosdescanso=?,narbitro=?,Coincidencia=?,Puntooro= ?,preinfantiles = ?, coneccion= ?,ncanchas=?,tiempocoincidencia=?,puertocom = ?,cuentaregresiva = ?,minpetos = ?  where id_configuracion = ? ", oleDbConec)
                 With myselectcommand1.SelectCommand.Parameters
                     .AddWithValue("hacersonidoiniciar", "" & Variables_publicas.Hacersonaraiiniciar)
                     .AddWithValue("sonidoiniciar", "" & Variables_publicas.Sonaraiiniciar)
@@ -255,6 +257,7 @@ Public Class parametrosform
                     ' The saved countdown flag comes from Cuentaregresivar (set above). Mostrar
                     ' reads Cuentaregresivavar, so both are given the same value on save.
                     .AddWithValue("cuentaregresiva", "" & Variables_publicas.Cuentaregresivar)
+                    .AddWithValue("minpetos", "" & Variables_publicas.Minpetos)
                     .AddWithValue("id_configuracion", Val(Variables_publicas.idconfiguracion))
                 End With
                 Dim myDataSet As New DataSet
@@ -290,7 +293,7 @@ Public Class parametrosform
         ofn.lStructSize = Len(ofn)
         ofn.hwndOwner = Me.Handle.ToInt32()
         ofn.hInstance = GetHInstance().ToInt32()
-        ofn.lpstrFilter = "Archivos wav" & vbNullChar & "*.wav"
+        ofn.lpstrFilter = "Archivos wav" & vbNullChar & "*.wav" & vbNullChar
         ofn.lpstrFile = Space(254)
         ofn.nMaxFile = 255
         ofn.lpstrFileTitle = Space(254)
@@ -315,7 +318,7 @@ Public Class parametrosform
         ofn.lStructSize = Len(ofn)
         ofn.hwndOwner = Me.Handle.ToInt32()
         ofn.hInstance = GetHInstance().ToInt32()
-        ofn.lpstrFilter = "Archivos wav" & vbNullChar & "*.wav"
+        ofn.lpstrFilter = "Archivos wav" & vbNullChar & "*.wav" & vbNullChar
         ofn.lpstrFile = Space(254)
         ofn.nMaxFile = 255
         ofn.lpstrFileTitle = Space(254)

@@ -25,6 +25,14 @@ Public Class JudgesTests
 
                       pick(0)
                       Assert.Equal("11", jueces.Rut_txt.Text)
+                      ' The blank row at the end clears the fields and leaves only adding.
+                      jueces.DataGridView1.CurrentCell = jueces.DataGridView1.Rows(2).Cells(1)
+                      Court.Click(jueces.DataGridView1)
+                      Assert.Equal({"", "False", "False", "True"}, {jueces.Rut_txt.Text, CStr(jueces.Editar_btn.Enabled), CStr(jueces.Eliminar_btn.Enabled), CStr(jueces.Agregar_btn.Enabled)})
+                      jueces.Close()
+                      MyProject.Forms.menuform.Configurarjueces_btn.PerformClick()
+                      jueces = MyProject.Forms.cargarjueces
+                      pick(0)
                       jueces.Nombre_txt.Text = "Ana Maria"
                       Court.Answer(DialogResult.Yes)
                       jueces.Editar_btn.PerformClick()
@@ -65,13 +73,15 @@ Public Class ParametersTests
                       p.Ncombates_txt.Text = "2"
                       p.Segundos_txt.Text = "90"
                       p.Segundosdescanso_txt.Text = "30"
-                      p.Arbitros.Text = "3"
+                      p.Arbitros.Text = "10"
                       p.Coincidencia_txt.Text = "3"
+                      p.coincidencias_txt.Text = "900"
+                      p.Potminpetos_txt.Text = "40"
                       p.Grabar.PerformClick()
                       Assert.Equal("Parametros: Cambios aplicados", Court.Messages.Last())
-                      Assert.Equal({"2", "90", "30", "3", "3"}, {Nrounds, CStr(Duracion_rounds), CStr(Segundosdescanso), CStr(Arbitros), CStr(Coincidencia)})
-                      Dim row = Court.Rows("select nround, segundosround, Segundosdescanso, narbitro, Coincidencia from configuracion").Rows(0)
-                      Assert.Equal({"2", "90", "30", "3", "3"}, row.ItemArray.Select(Function(v) CStr(v)))
+                      Assert.Equal({"2", "90", "30", "10", "3", "900", "40"}, {Nrounds, CStr(Duracion_rounds), CStr(Segundosdescanso), CStr(Arbitros), CStr(Coincidencia), CStr(Tiempocoincidencia), Minpetos})
+                      Dim row = Court.Rows("select nround, segundosround, Segundosdescanso, narbitro, Coincidencia, tiempocoincidencia, minpetos from configuracion").Rows(0)
+                      Assert.Equal({"2", "90", "30", "10", "3", "900", "40"}, row.ItemArray.Select(Function(v) CStr(v)))
 
                       p.TabControl1.SelectedTab = p.Coneccion
                       p.Coneccion_btn.PerformClick()
