@@ -75,12 +75,13 @@ Partial Public Class combateform
                 Dim conexion5 As OleDb.OleDbConnection
                 Dim dts5 As DataSet
                 conexion5 = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
-                adaptador7 = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round) values (?,?,?,'Doble punto rojo',?,?) ", conexion5)
+                adaptador7 = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round,juez) values (?,?,?,'Doble punto rojo',?,?,?) ", conexion5)
                 adaptador7.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
                 adaptador7.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
                 adaptador7.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
                 adaptador7.SelectCommand.Parameters.AddWithValue("tiempocombate", Tiempocombatetotal.Text)
                 adaptador7.SelectCommand.Parameters.AddWithValue("round", Round_lbl.Text)
+                adaptador7.SelectCommand.Parameters.AddWithValue("juez", If(Juezcentral_var, ""))
                 dts5 = New DataSet
                 adaptador7.Fill(dts5)
 
@@ -112,7 +113,7 @@ Partial Public Class combateform
                 Dim conexion5 As OleDb.OleDbConnection
                 Dim dts5 As DataSet
                 conexion5 = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
-                adaptador7 = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round) values (?,?,?,'Doble punto rojo',?,?) ", conexion5)
+                adaptador7 = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round) values (?,?,?,'Triple punto rojo',?,?) ", conexion5)
                 adaptador7.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
                 adaptador7.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
                 adaptador7.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
@@ -233,7 +234,7 @@ Partial Public Class combateform
                 Dim conexion5 As OleDb.OleDbConnection
                 Dim dts5 As DataSet
                 conexion5 = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
-                adaptador7 = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round) values (?,?,?,'Doble punto azul',?,?) ", conexion5)
+                adaptador7 = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round) values (?,?,?,'Triple punto azul',?,?) ", conexion5)
                 adaptador7.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
                 adaptador7.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
                 adaptador7.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
@@ -527,8 +528,8 @@ Partial Public Class combateform
 
     Private Sub Iniciar_btn_Click(sender As Object, e As EventArgs) Handles Iniciar_btn.Click
         ' The button text holds the state. CARGAR leads to PREPARAR, ButtonTextOpenPort starts the
-        ' bout, and then PAUSE and CONTINUAR alternate. REANUDAR resumes without calling
-        ' Habilitadescanso.
+        ' bout, and then PAUSE and CONTINUAR alternate. REANUDAR starts the next round after a
+        ' rest, like CONTINUAR.
         If Iniciar_btn.Text = "CARGAR" Then
             Fecha_var = "" & Now.Date
             Fecha_varmysql = "" & Now.Year & "-" & Now.Month & "-" & Now.Day
@@ -549,6 +550,8 @@ Partial Public Class combateform
             Reiniciarcombate_btn.Enabled = True
         ElseIf Iniciar_btn.Text = "REANUDAR" Then
             Tiempocombate.Enabled = True
+            Round_lbl.Text = "R" & Roundolocal
+            Habilitadescanso()
             Iniciar_btn.Text = "PAUSE"
         ElseIf Iniciar_btn.Text = "CONTINUAR" Then
             Tiempocombate.Enabled = True

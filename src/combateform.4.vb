@@ -664,8 +664,7 @@ Partial Public Class combateform
     End Sub
 
     Private Sub Down_unidadmin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Down_unidadmin.Click
-        ' The guard checks only that ai stays at or above zero; minutes and seconds are not
-        ' borrowed between each other.
+        ' The guard checks only that ai stays at or above zero.
         If (((ai - 60) >= 0) And (Minutoscombate >= 0)) Then
             Minutoscombate = Minutoscombate - 1
             ai = ai - 60
@@ -689,6 +688,10 @@ Partial Public Class combateform
         If (((ai - 10) >= 0) And (Minutoscombate >= 0)) Then
             Segundoscombate = Segundoscombate - 10
             ai = ai - 10
+            If (Segundoscombate < 0) Then
+                Segundoscombate = Segundoscombate + 60
+                Minutoscombate = Minutoscombate - 1
+            End If
             If (Minutoscombate < 10) Then
 
                 If (Segundoscombate < 10) Then
@@ -710,6 +713,10 @@ Partial Public Class combateform
         If (((ai - 1) >= 0) And (Minutoscombate >= 0)) Then
             Segundoscombate = Segundoscombate - 1
             ai = ai - 1
+            If (Segundoscombate < 0) Then
+                Segundoscombate = Segundoscombate + 60
+                Minutoscombate = Minutoscombate - 1
+            End If
             If (Minutoscombate < 10) Then
 
                 If (Segundoscombate < 10) Then

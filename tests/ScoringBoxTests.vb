@@ -70,12 +70,17 @@ Public Class ScoringBoxTests
                       Assert.Equal(10, bars.Distinct().Count())
                       Court.Send("R,50")
                       Assert.Equal("05", rojo.Text)
+                      Court.Tick(combate.Timer1)
+                      bars = Lit(combate.Controls.Cast(Of Control)().Where(Function(c) c.Name.StartsWith("Disred")))
+                      Court.Send("R,100")
+                      Assert.Equal("06", rojo.Text)
+                      Assert.Equal(10, bars.Distinct().Count())
 
                       Dim judge = Function(n As Integer) Bout.Officials(n)
                       Assert.Equal({judge(1), judge(2), judge(1), judge(2), judge(1), judge(2), judge(1), judge(2), judge(1), judge(2),
-                                    judge(3), judge(4), "Peto electronico", "Peto electronico", "Peto electronico", "Peto electronico"},
+                                    judge(3), judge(4), "Peto electronico", "Peto electronico", "Peto electronico", "Peto electronico", "Peto electronico"},
                                    Court.Column("select juez from ejercicio_arbitros where numcombate = '7' order by rowid"))
-                      Assert.Equal({"Punto azul", "Doble punto azul", "Doble punto azul", "Punto rojo", "Doble punto rojo", "Punto azul", "Punto azul", "Punto rojo"},
+                      Assert.Equal({"Punto azul", "Triple punto azul", "Doble punto azul", "Punto rojo", "Triple punto rojo", "Punto azul", "Punto azul", "Punto rojo", "Punto rojo"},
                                    Court.Column("select accion from ejercicio_arbitros where codigo = ? order by rowid", combate.Codigocombate))
                   End Sub)
     End Sub
