@@ -41,7 +41,7 @@ Public Class verresultados
         If DataGridView2.SelectedRows.Count = 0 Then Exit Sub
         ' Cells(3) is codigo, the fourth column of the Load and Buscar queries, so reordering
         ' those SELECT lists breaks this. The field therefore holds codigo, not num_combate.
-        Numerocombateconsulta = DataGridView2.SelectedRows.Item(0).Cells(3).Value.ToString
+        Numerocombateconsulta = "" & DataGridView2.SelectedRows.Item(0).Cells(3).Value
         Consultardetallecombatemostrar()
 
         Arbitroscombate_btn.Visible = True
