@@ -59,7 +59,6 @@ Module Variables_publicas
     Public bits_var_predeterminado As Integer 'bits de resolucion
     Public Ejex_var_predeterminado As Integer
     Public Ejey_var_predeterminado As Integer
-    Public Cuentaregresivar As String 'Cuenta para saber cuantos combates se han realizado
     Public Puertocomvar As String 'puerto de conexion
     Public Cuentaregresivavar As String 'variable utilizada para refrescar la vista de combate
 

@@ -1,7 +1,4 @@
-Imports MySql.Data.MySqlClient
 Imports System.Data.OleDb
-Imports System.Runtime.InteropServices
-Imports System.Media
 Imports Microsoft.VisualBasic.Compatibility.VB6
 Public Class parametrosform
     Private Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" ( _
@@ -118,8 +115,7 @@ Public Class parametrosform
     ''' </summary>
     Private Sub Play1_Click(sender As System.Object, e As System.EventArgs)
         If Dir(Sonido_round_txt.Text, FileAttribute.Archive) <> "" Then
-            Dim archivo As Object = Sonido_round_txt.Text
-            Dim retVal As Object = sndPlaySound("" & archivo & "", SND_ASYNC)
+            sndPlaySound(Sonido_round_txt.Text, SND_ASYNC)
         Else
             MsgBox("Error de ruta, el archivo no existe")
             Sonido_round_txt.Focus()
@@ -131,8 +127,7 @@ Public Class parametrosform
     ''' </summary>
     Private Sub Play2_Click(sender As System.Object, e As System.EventArgs)
         If Dir(Sonido_punto_txt.Text, FileAttribute.Archive) <> "" Then
-            Dim archivo As Object = Sonido_punto_txt.Text
-            Dim retVal As Object = sndPlaySound("" & archivo & "", SND_ASYNC)
+            sndPlaySound(Sonido_punto_txt.Text, SND_ASYNC)
         Else
             MsgBox("Error de ruta, el archivo no existe")
             Sonido_punto_txt.Focus()
@@ -182,12 +177,6 @@ Public Class parametrosform
                 Else
                     Variables_publicas.Hacersonaraiiniciar = "no"
                 End If
-            If Cuentaregresiva_check.Checked = True Then
-                Variables_publicas.Cuentaregresivar = "si"
-            Else
-                Variables_publicas.Cuentaregresivar = "no"
-
-            End If
             Variables_publicas.Sonido_punto = Me.Sonido_punto_txt.Text
             Variables_publicas.Nrounds = Me.Ncombates_txt.Text
             Variables_publicas.Duracion_rounds = Me.Segundos_txt.Text
@@ -199,12 +188,6 @@ Public Class parametrosform
             Else
                 Variables_publicas.Hacersonidopunto = "no"
             End If
-            Variables_publicas.Sonido_punto = Sonido_punto_txt.Text
-            Variables_publicas.Nrounds = Ncombates_txt.Text
-            Variables_publicas.Duracion_rounds = Segundos_txt.Text
-            Variables_publicas.Segundosdescanso = Segundosdescanso_txt.Text
-            Variables_publicas.Arbitros = Arbitros.Text
-            Variables_publicas.Coincidencia = Coincidencia_txt.Text
 
             If Puntooro_check.Checked = True Then
                 Variables_publicas.Puntoorovar = "si"
@@ -254,9 +237,7 @@ Public Class parametrosform
                     ' The COM port is not edited on this form. It is written back with its current
                     ' global value so the UPDATE keeps it.
                     .AddWithValue("puertocom", "" & Variables_publicas.Puertocomvar)
-                    ' The saved countdown flag comes from Cuentaregresivar (set above). Mostrar
-                    ' reads Cuentaregresivavar, so both are given the same value on save.
-                    .AddWithValue("cuentaregresiva", "" & Variables_publicas.Cuentaregresivar)
+                    .AddWithValue("cuentaregresiva", "" & Variables_publicas.Cuentaregresivavar)
                     .AddWithValue("minpetos", "" & Variables_publicas.Minpetos)
                     .AddWithValue("id_configuracion", Val(Variables_publicas.idconfiguracion))
                 End With
@@ -301,7 +282,6 @@ Public Class parametrosform
         ofn.lpstrInitialDir = CurDir()
         ofn.flags = OFN_READONLY
         ofn.lpstrTitle = " Seleccionar archivo de audio"
-        Temp = ""
         ' GetOpenFileName returns nonzero when a file is picked and zero on cancel, so a cancel
         ' leaves the text box as it was.
         Temp = GetOpenFileName(ofn)
@@ -326,7 +306,6 @@ Public Class parametrosform
         ofn.lpstrInitialDir = CurDir()
         ofn.flags = OFN_READONLY
         ofn.lpstrTitle = " Seleccionar archivo de audio"
-        Temp = ""
         Temp = GetOpenFileName(ofn)
         ' Nonzero means a file was picked. Trim removes the buffer's space padding, and a cancel
         ' leaves the text box as it was.
