@@ -1,5 +1,4 @@
 Imports System.Data.OleDb
-Imports System.ComponentModel
 
 Public Class Juecescombate
     Private Sub Juecescombate_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked

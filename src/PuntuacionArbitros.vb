@@ -1,6 +1,3 @@
-Imports System.Data
-Imports System.Data.SqlClient
-Imports System.Data.OleDb
 Public Class Puntuacionarbitros
 
     ''' <summary>

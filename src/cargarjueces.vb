@@ -1,4 +1,3 @@
-Imports System.ComponentModel
 Public Class cargarjueces
     
     ''' <summary>

@@ -1,7 +1,6 @@
 Partial Public Class combateform
-    Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub combateform_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Showing and then hiding Registro_red forces its Load to run once without leaving it on
         ' screen; this only happens when Coneccionvar is exactly "si".
@@ -106,7 +105,7 @@ Partial Public Class combateform
     End Sub
 
 
-    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub combateform_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The menu is shown before this form has finished closing.
         menuform.Show()
         menuform.Desconectar()

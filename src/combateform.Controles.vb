@@ -1,5 +1,4 @@
 Partial Class combateform
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Tiempomedico_btn As System.Windows.Forms.Button

@@ -1,6 +1,5 @@
 Imports System.Data.OleDb
 Partial Public Class combateform
-    Inherits System.Windows.Forms.Form
 
     Private Sub Menosunafaltaazul_txt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menosunafaltaazul_txt.Click
 
@@ -736,9 +735,9 @@ Partial Public Class combateform
     End Sub
 
     Private Sub COMBATE_txt_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles COMBATE_txt.KeyPress
-        ' Enter (character 13) prepares the bout and moves focus to the start button. The header
+        ' Enter prepares the bout and moves focus to the start button. The header
         ' shows numCombate_var as it stands after Preparar.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Preparar()
             Iniciar_btn.Focus()
             Numcom_lbl.Text = "COMBATE N° " + numCombate_var

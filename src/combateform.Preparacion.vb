@@ -1,8 +1,4 @@
-Imports System.IO.Ports
-Imports System.Drawing
-
 Partial Public Class combateform
-    Inherits System.Windows.Forms.Form
 
     ' Declaration form variables of the applicaion. This variables are declare globally
     'to be accesed and modified in all the application.

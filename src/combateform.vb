@@ -1,5 +1,3 @@
-Imports System.Threading
-Imports System.ComponentModel
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class combateform

@@ -1,6 +1,5 @@
 Imports System.Data.OleDb
 Imports System.IO.Ports
-Imports System.Threading
 ''' <summary>
 ''' Main menu form. It owns UserPort1 and the port settings dialog, routes serial data from the
 ''' shared ComPorts events to combateform and Diagnostico, and logs each recognised signal in
