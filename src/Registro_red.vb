@@ -6,22 +6,20 @@ Public Class Registro_red
     ''' iniciacombate must run first on this same form instance.
     ''' </summary>
     Dim codigocombate As String
-    Dim Fechahoy As String
-    Dim comando As MySqlCommand
     Dim Fecha_hoy As String
     Dim Hora_hoy As String
     Function Ganarojored()
-        Dim cn1 As New MySqlConnection("data source='" & ipservidor & "';user id='" & userservidor & "'; password='" & passwordservidor & "'; database='solrafen'")
+        Dim cn As New MySqlConnection("data source='" & ipservidor & "';user id='" & userservidor & "'; password='" & passwordservidor & "'; database='solrafen'")
         ' Stores the current scores, sets gana to 'Rojo' and estado to 'Terminado', which ends the
         ' bout.
         Dim QUERY = "update combate set azul = @azul, rojo = @rojo, comentario = 'Gana rojo' , gana ='Rojo' , estado = 'Terminado' where codigo = @codigo "
-        Dim da As New MySqlDataAdapter(QUERY, cn1)
+        Dim da As New MySqlDataAdapter(QUERY, cn)
         ' Scores are sent as the labels' text, not as parsed numbers.
         da.SelectCommand.Parameters.AddWithValue("@azul", combateform.Azulpunto_lbl.Text)
         da.SelectCommand.Parameters.AddWithValue("@rojo", combateform.Rojopunto_lbl.Text)
         da.SelectCommand.Parameters.AddWithValue("@codigo", codigocombate)
         Dim dt As New DataTable()
-        ' Fill opens and closes cn1 itself because it starts closed; the UPDATE returns no rows,
+        ' Fill opens and closes cn itself because it starts closed; the UPDATE returns no rows,
         ' so dt stays empty.
         da.Fill(dt)
 
@@ -31,9 +29,9 @@ Public Class Registro_red
     End Function
 
     Function Ganaazulred()
-        Dim cn1 As New MySqlConnection("data source='" & ipservidor & "';user id='" & userservidor & "'; password='" & passwordservidor & "'; database='solrafen'")
+        Dim cn As New MySqlConnection("data source='" & ipservidor & "';user id='" & userservidor & "'; password='" & passwordservidor & "'; database='solrafen'")
         Dim QUERY = "update combate set azul = @azul, rojo = @rojo, comentario = 'Gana azul' , gana ='Azul' , estado = 'Terminado' where codigo = @codigo "
-        Dim da As New MySqlDataAdapter(QUERY, cn1)
+        Dim da As New MySqlDataAdapter(QUERY, cn)
         da.SelectCommand.Parameters.AddWithValue("@azul", combateform.Azulpunto_lbl.Text)
         da.SelectCommand.Parameters.AddWithValue("@rojo", combateform.Rojopunto_lbl.Text)
         da.SelectCommand.Parameters.AddWithValue("@codigo", codigocombate)
@@ -43,11 +41,11 @@ Public Class Registro_red
     End Function
 
     Function finround()
-        Dim cn1 As New MySqlConnection("data source='" & ipservidor & "';user id='" & userservidor & "'; password='" & passwordservidor & "'; database='solrafen'")
+        Dim cn As New MySqlConnection("data source='" & ipservidor & "';user id='" & userservidor & "'; password='" & passwordservidor & "'; database='solrafen'")
         ' Only the scores and comment change; estado keeps its earlier value, so the bout stays
         ' running.
         Dim QUERY = "update combate set azul = @azul, rojo = @rojo, comentario = 'termino de roun' where codigo = @codigo "
-        Dim da As New MySqlDataAdapter(QUERY, cn1)
+        Dim da As New MySqlDataAdapter(QUERY, cn)
         da.SelectCommand.Parameters.AddWithValue("@azul", combateform.Azulpunto_lbl.Text)
         da.SelectCommand.Parameters.AddWithValue("@rojo", combateform.Rojopunto_lbl.Text)
         da.SelectCommand.Parameters.AddWithValue("@codigo", codigocombate)

@@ -24,23 +24,23 @@ Partial Public Class combateform
                 Competidorevento = "Rojo"
                 Grabar_detalle()
 
-                Dim adaptador7 As OleDb.OleDbDataAdapter
-                Dim conexion5 As OleDb.OleDbConnection
-                Dim dts5 As DataSet
-                conexion5 = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
+                Dim adaptador As OleDb.OleDbDataAdapter
+                Dim conexion As OleDb.OleDbConnection
+                Dim dts As DataSet
+                conexion = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
                 ' Fill runs the SelectCommand, which here is an INSERT, so each call writes one
-                ' row and dts5 stays empty. OleDb binds parameters by position, so the
+                ' row and dts stays empty. OleDb binds parameters by position, so the
                 ' AddWithValue calls must stay in the order of the ? placeholders. Shared values
                 ' that are Nothing are sent as "".
-                adaptador7 = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round,juez) values (?,?,?,'Punto rojo',?,?,?) ", conexion5)
-                adaptador7.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("tiempocombate", Tiempocombatetotal.Text)
-                adaptador7.SelectCommand.Parameters.AddWithValue("round", Round_lbl.Text)
-                adaptador7.SelectCommand.Parameters.AddWithValue("juez", If(Juezcentral_var, ""))
-                dts5 = New DataSet
-                adaptador7.Fill(dts5)
+                adaptador = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round,juez) values (?,?,?,'Punto rojo',?,?,?) ", conexion)
+                adaptador.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("tiempocombate", Tiempocombatetotal.Text)
+                adaptador.SelectCommand.Parameters.AddWithValue("round", Round_lbl.Text)
+                adaptador.SelectCommand.Parameters.AddWithValue("juez", If(Juezcentral_var, ""))
+                dts = New DataSet
+                adaptador.Fill(dts)
 
                 ' Scores under 10 get a leading zero, so 7 shows "07" and 12 shows "12".
                 If Punto_rojo < 10 Then
@@ -71,19 +71,19 @@ Partial Public Class combateform
                 Grabar_detalle()
 
 
-                Dim adaptador7 As OleDb.OleDbDataAdapter
-                Dim conexion5 As OleDb.OleDbConnection
-                Dim dts5 As DataSet
-                conexion5 = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
-                adaptador7 = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round,juez) values (?,?,?,'Doble punto rojo',?,?,?) ", conexion5)
-                adaptador7.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("tiempocombate", Tiempocombatetotal.Text)
-                adaptador7.SelectCommand.Parameters.AddWithValue("round", Round_lbl.Text)
-                adaptador7.SelectCommand.Parameters.AddWithValue("juez", If(Juezcentral_var, ""))
-                dts5 = New DataSet
-                adaptador7.Fill(dts5)
+                Dim adaptador As OleDb.OleDbDataAdapter
+                Dim conexion As OleDb.OleDbConnection
+                Dim dts As DataSet
+                conexion = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
+                adaptador = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round,juez) values (?,?,?,'Doble punto rojo',?,?,?) ", conexion)
+                adaptador.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("tiempocombate", Tiempocombatetotal.Text)
+                adaptador.SelectCommand.Parameters.AddWithValue("round", Round_lbl.Text)
+                adaptador.SelectCommand.Parameters.AddWithValue("juez", If(Juezcentral_var, ""))
+                dts = New DataSet
+                adaptador.Fill(dts)
 
                 If Punto_rojo < 10 Then
                     Rojopunto_lbl.Text = "0" & Punto_rojo
@@ -109,18 +109,18 @@ Partial Public Class combateform
                 Grabar_detalle()
 
 
-                Dim adaptador7 As OleDb.OleDbDataAdapter
-                Dim conexion5 As OleDb.OleDbConnection
-                Dim dts5 As DataSet
-                conexion5 = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
-                adaptador7 = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round) values (?,?,?,'Triple punto rojo',?,?) ", conexion5)
-                adaptador7.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("tiempocombate", Tiempocombatetotal.Text)
-                adaptador7.SelectCommand.Parameters.AddWithValue("round", Round_lbl.Text)
-                dts5 = New DataSet
-                adaptador7.Fill(dts5)
+                Dim adaptador As OleDb.OleDbDataAdapter
+                Dim conexion As OleDb.OleDbConnection
+                Dim dts As DataSet
+                conexion = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
+                adaptador = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round) values (?,?,?,'Triple punto rojo',?,?) ", conexion)
+                adaptador.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("tiempocombate", Tiempocombatetotal.Text)
+                adaptador.SelectCommand.Parameters.AddWithValue("round", Round_lbl.Text)
+                dts = New DataSet
+                adaptador.Fill(dts)
 
                 If Punto_rojo < 10 Then
                     Rojopunto_lbl.Text = "0" & Punto_rojo
@@ -164,18 +164,18 @@ Partial Public Class combateform
                 Competidorevento = "Azul"
                 Grabar_detalle()
 
-                Dim adaptador7 As OleDb.OleDbDataAdapter
-                Dim conexion5 As OleDb.OleDbConnection
-                Dim dts5 As DataSet
-                conexion5 = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
-                adaptador7 = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round) values (?,?,?,'Punto azul',?,?) ", conexion5)
-                adaptador7.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("tiempocombate", Tiempocombatetotal.Text)
-                adaptador7.SelectCommand.Parameters.AddWithValue("round", Round_lbl.Text)
-                dts5 = New DataSet
-                adaptador7.Fill(dts5)
+                Dim adaptador As OleDb.OleDbDataAdapter
+                Dim conexion As OleDb.OleDbConnection
+                Dim dts As DataSet
+                conexion = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
+                adaptador = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round) values (?,?,?,'Punto azul',?,?) ", conexion)
+                adaptador.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("tiempocombate", Tiempocombatetotal.Text)
+                adaptador.SelectCommand.Parameters.AddWithValue("round", Round_lbl.Text)
+                dts = New DataSet
+                adaptador.Fill(dts)
 
 
                 If Punto_azul < 10 Then
@@ -197,18 +197,18 @@ Partial Public Class combateform
                 Competidorevento = "Azul"
                 Grabar_detalle()
 
-                Dim adaptador7 As OleDb.OleDbDataAdapter
-                Dim conexion5 As OleDb.OleDbConnection
-                Dim dts5 As DataSet
-                conexion5 = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
-                adaptador7 = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round) values (?,?,?,'Doble punto azul',?,?) ", conexion5)
-                adaptador7.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("tiempocombate", Tiempocombatetotal.Text)
-                adaptador7.SelectCommand.Parameters.AddWithValue("round", Round_lbl.Text)
-                dts5 = New DataSet
-                adaptador7.Fill(dts5)
+                Dim adaptador As OleDb.OleDbDataAdapter
+                Dim conexion As OleDb.OleDbConnection
+                Dim dts As DataSet
+                conexion = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
+                adaptador = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round) values (?,?,?,'Doble punto azul',?,?) ", conexion)
+                adaptador.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("tiempocombate", Tiempocombatetotal.Text)
+                adaptador.SelectCommand.Parameters.AddWithValue("round", Round_lbl.Text)
+                dts = New DataSet
+                adaptador.Fill(dts)
 
 
                 If Punto_azul < 10 Then
@@ -230,18 +230,18 @@ Partial Public Class combateform
                 Competidorevento = "Azul"
                 Grabar_detalle()
 
-                Dim adaptador7 As OleDb.OleDbDataAdapter
-                Dim conexion5 As OleDb.OleDbConnection
-                Dim dts5 As DataSet
-                conexion5 = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
-                adaptador7 = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round) values (?,?,?,'Triple punto azul',?,?) ", conexion5)
-                adaptador7.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
-                adaptador7.SelectCommand.Parameters.AddWithValue("tiempocombate", Tiempocombatetotal.Text)
-                adaptador7.SelectCommand.Parameters.AddWithValue("round", Round_lbl.Text)
-                dts5 = New DataSet
-                adaptador7.Fill(dts5)
+                Dim adaptador As OleDb.OleDbDataAdapter
+                Dim conexion As OleDb.OleDbConnection
+                Dim dts As DataSet
+                conexion = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\solrafen\bd.mdb; User Id=admin;Password=;")
+                adaptador = New OleDb.OleDbDataAdapter("insert into ejercicio_arbitros (codigo,fecha,hora,accion,tiempocombate,round) values (?,?,?,'Triple punto azul',?,?) ", conexion)
+                adaptador.SelectCommand.Parameters.AddWithValue("codigo", If(Codigocombate, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("fecha", If(Fecha_var, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("hora", If(Hora_var, ""))
+                adaptador.SelectCommand.Parameters.AddWithValue("tiempocombate", Tiempocombatetotal.Text)
+                adaptador.SelectCommand.Parameters.AddWithValue("round", Round_lbl.Text)
+                dts = New DataSet
+                adaptador.Fill(dts)
 
 
                 If Punto_azul < 10 Then

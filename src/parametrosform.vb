@@ -218,8 +218,8 @@ Public Class parametrosform
                 ' Jet OLE DB ignores parameter names and binds by position, so the AddWithValue
                 ' calls below must stay in the same order as the ? marks, with id_configuracion
                 ' last for the WHERE clause.
-                Dim myselectcommand1 = New OleDbDataAdapter("UPDATE configuracion set  hacersonidoiniciar=?,sonidoiniciar=?,Hacersonidopunto=?,sonidopunto=?,nround=?,segundosround=?,Segundosdescanso=?,narbitro=?,Coincidencia=?,Puntooro= ?,preinfantiles = ?, coneccion= ?,ncanchas=?,tiempocoincidencia=?,puertocom = ?,cuentaregresiva = ?,minpetos = ?  where id_configuracion = ? ", oleDbConec)
-                With myselectcommand1.SelectCommand.Parameters
+                Dim adaptador = New OleDbDataAdapter("UPDATE configuracion set  hacersonidoiniciar=?,sonidoiniciar=?,Hacersonidopunto=?,sonidopunto=?,nround=?,segundosround=?,Segundosdescanso=?,narbitro=?,Coincidencia=?,Puntooro= ?,preinfantiles = ?, coneccion= ?,ncanchas=?,tiempocoincidencia=?,puertocom = ?,cuentaregresiva = ?,minpetos = ?  where id_configuracion = ? ", oleDbConec)
+                With adaptador.SelectCommand.Parameters
                     .AddWithValue("hacersonidoiniciar", "" & Variables_publicas.Hacersonaraiiniciar)
                     .AddWithValue("sonidoiniciar", "" & Variables_publicas.Sonaraiiniciar)
                     .AddWithValue("Hacersonidopunto", "" & Variables_publicas.Hacersonidopunto)
@@ -244,7 +244,7 @@ Public Class parametrosform
                 Dim myDataSet As New DataSet
                 ' Fill opens the connection, runs the UPDATE and closes it again. No rows come
                 ' back, so the DataSet stays empty and only serves to run the command.
-                myselectcommand1.Fill(myDataSet)
+                adaptador.Fill(myDataSet)
                 MsgBox("Cambios aplicados", MsgBoxStyle.Information, "Parametros")
             End If
         End If
