@@ -1,21 +1,10 @@
-''' <summary>
-''' Module members are shared by every form in the program, so one form's write is seen by all of
-''' them.
-''' </summary>
 Module Variables_publicas
-    ''' <summary>
-    ''' These fields have no declared type, so they hold Object; convert them before comparing or
-    ''' doing arithmetic.
-    ''' </summary>
     Public idconfiguracion
     Public Hacersonaraiiniciar 'si esta habilitado para que suene el sonido al inicario el combate
     Public Sonaraiiniciar 'numero del sonido
     Public Hacersonidopunto 'si esta habilitado para que suene el sonido cuando lleguen los puntos
     Public Sonido_punto 'numero del sonido
 
-    ''' <summary>
-    ''' Held as text, so parse it before using it as a count.
-    ''' </summary>
     Public Nrounds As String 'Numero de rounds
     Public Duracion_rounds 'Duracion de los rounds
     Public Segundosdescanso 'Tiempo de descanso entre rounds
@@ -52,10 +41,6 @@ Module Variables_publicas
     Public bits_var As Integer ' bits de resolucion
     Public Ejex_var As Integer ' eje x
     Public Ejey_var As Integer 'eje y
-    ''' <summary>
-    ''' Kept apart from bits_var, Ejex_var and Ejey_var, so changing those leaves these values
-    ''' unchanged.
-    ''' </summary>
     Public bits_var_predeterminado As Integer 'bits de resolucion
     Public Ejex_var_predeterminado As Integer
     Public Ejey_var_predeterminado As Integer

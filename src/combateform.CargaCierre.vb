@@ -50,8 +50,6 @@ Partial Public Class combateform
         Cargarjuez4()
         Cargarjuezcentral()
 
-        ' In Visual Basic a Nothing string also equals "", so an unset name also falls back to the
-        ' default label.
         If Cronometrista_var = "" Then
 
             Crono_txt.Text = "Cronometrista"

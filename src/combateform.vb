@@ -6,14 +6,9 @@ Partial Public Class combateform
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' components stays Nothing when the designer added no component needing disposal, so it is
-        ' checked first. When disposing is False (finalizer path), managed objects must not be
-        ' touched.
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
-        ' The base class must always run, whatever the branch above did, or the window handle and
-        ' base resources are not released.
         MyBase.Dispose(disposing)
     End Sub
 
@@ -60,10 +55,6 @@ Partial Public Class combateform
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Panel7 As System.Windows.Forms.Panel
     Friend WithEvents Panel8 As System.Windows.Forms.Panel
-    ''' <summary>
-    ''' There are ten panels per colour, numbered 1 to 10. The count is fixed by these declarations,
-    ''' so code indexing them cannot go past 10.
-    ''' </summary>
     Friend WithEvents Disred10 As System.Windows.Forms.Panel
     Friend WithEvents Disred9 As System.Windows.Forms.Panel
     Friend WithEvents Disred8 As System.Windows.Forms.Panel
@@ -97,16 +88,8 @@ Partial Public Class combateform
     Friend MyPortSettingsDialog As PortSettingsDialog
     Friend UserPort1 As ComPorts
 
-    ''' <summary>
-    ''' Controls may only be touched from the thread that created them. Work arriving from another
-    ''' thread must be marshalled through a delegate such as this one.
-    ''' </summary>
     Private AccessFormMarshalDelegate1 As AccessFormMarshalDelegate
 
-    ''' <summary>
-    ''' Const values are fixed at compile time. Changing the button captions means editing these
-    ''' values.
-    ''' </summary>
     Const ModuleName As String = "Diagnostico"
     Const ButtonTextClosePort As String = "DETENER"
 
@@ -117,19 +100,11 @@ Partial Public Class combateform
         InitializeComponent()
     End Sub
 
-    ''' <summary>
-    ''' Field initializers run before the body of Sub New, so these colours are already set when
-    ''' InitializeComponent executes.
-    ''' </summary>
     Private colorReceive As Color = Color.Green
     Private colorTransmit As Color = Color.Red
 
     Private maximumTextBoxLength As Integer
 
-    ''' <summary>
-    ''' This is Nothing until first assigned. VB's &amp; treats Nothing as an empty string, but
-    ''' calling a member on it throws.
-    ''' </summary>
     Private receiveBuffer As String
     Private savedOpenPortOnStartup As Boolean
     Private userInputIndex As Integer
@@ -137,10 +112,6 @@ Partial Public Class combateform
 
     Public Estado As String
 
-    ''' <summary>
-    ''' Integer fields start at 0 for each new form instance. Nothing here limits their range, and
-    ''' being Public, any form holding a reference can change them.
-    ''' </summary>
     Public Punto_rojo As Integer
     Public Punto_azul As Integer
     Public Segundoscombate As Integer
@@ -151,10 +122,6 @@ Partial Public Class combateform
     Public Segundothiempo As Integer 'segundos del round en curso
     Public Contadorcascoazul As Integer
 
-    ''' <summary>
-    ''' These are private, unlike the Public counters around them. Code outside this class cannot
-    ''' read or reset them through the field.
-    ''' </summary>
     Dim Faltaazulvar As Integer
 
     Dim Faltarojovar As Integer
@@ -186,10 +153,6 @@ Partial Public Class combateform
     Public Contadorefectosrojo As Integer
     Public Contadorefectosazul As Integer
 
-    ''' <summary>
-    ''' These start at 0 like the other counters. A Form Timer stops firing once its form is
-    ''' disposed, so a stopped or closed form leaves the value as last set.
-    ''' </summary>
     Public Tiempomedicovar As Integer
     Public Tiempoesperavar As Integer
 
@@ -214,10 +177,6 @@ Partial Public Class combateform
     Public Horadetermino As String
 
 
-    ''' <summary>
-    ''' This flag is a String, not a Boolean, so a check must match the exact text stored. Any
-    ''' difference in case or spacing reads as a different state.
-    ''' </summary>
     Public Estamosenoro As String
 
 End Class
